@@ -288,7 +288,6 @@ Public Class GLSalesUnits
     End Sub
 
     Private Sub FindNow()
-        sunitcode.Text = 0
         mFindQuery = "select sunitcode as UnitId,sunitdesc as UnitName from GLSalesUnits "
         mFindQuery = mFindQuery + "where 1=1 "
         mFindCond = Trim(Replace(FindStr.Text, "'", ""))

@@ -1,0 +1,289 @@
+Imports System.Collections.Generic
+Imports System.IO
+Imports System.Linq
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports GLSALESUNITS_IXDEFEN
+Imports MySql.Data.MySqlClient
+Imports Xunit
+
+'Each test joins the form as the host does, against the database that .ci/run creates; the table
+'GLSalesUnits is emptied before and after each test.
+Public Class SalesUnitsTests
+    Implements IDisposable
+
+    Const Db As String = "server=localhost;port=3306;database=salesunits;user id=salesunits;password=salesunits;SslMode=Disabled"
+    Private form As GLSalesUnits
+
+    Public Sub New()
+        DBFunctions.dsnCompType = "MySQL"
+        DBFunctions.dsnCompStr = Db
+        sUserId = "tester"
+        sCompName = "Test Co"
+        sMenudesc = "Sales Units"
+        sFormpara = ""
+        sAccess = "1111"
+        sComponentPath = Path.GetDirectoryName(GetType(GLSalesUnits).Assembly.Location)
+        Sql("delete from GLSalesUnits")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If form IsNot Nothing Then form.Dispose()
+        Sql("delete from GLSalesUnits")
+    End Sub
+
+    Private Function Sql(query As String, ParamArray values() As Object) As DataTable
+        Dim dt As New DataTable
+        Using conn As New MySqlConnection(Db)
+            Using cmd As New MySqlCommand(query, conn)
+                For i = 0 To values.Length - 1
+                    cmd.Parameters.AddWithValue("@p" & i, values(i))
+                Next
+                Using da As New MySqlDataAdapter(cmd)
+                    da.Fill(dt)
+                End Using
+            End Using
+        End Using
+        Return dt
+    End Function
+
+    Private Sub AddUnit(code As Integer, name As String, Optional iscancel As Integer = 0, Optional islocked As Integer = 0)
+        Sql("insert into GLSalesUnits(sunitcode,sunitdesc,sunitprefix,address,telno,emailid,ntnno,gstno,srbno,iscancel,islocked) " &
+            "values(@p0,@p1,'PX','Addr','Tel','a@b.example','NTN','GST','SRB',@p2,@p3)", code, name, iscancel, islocked)
+    End Sub
+
+    Private Function Units() As DataTable
+        Return Sql("select * from GLSalesUnits order by sunitcode")
+    End Function
+
+    Private Sub Open()
+        form = New GLSalesUnits()
+        form.Show()
+        Application.DoEvents()
+    End Sub
+
+    Private Function GridCodes() As Integer()
+        Return form.GridFind.Rows.Cast(Of DataGridViewRow).Select(Function(r) CInt(r.Cells("UnitId").Value)).ToArray()
+    End Function
+
+    Private Sub DoubleClickRow(row As Integer)
+        GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).
+            Invoke(form.GridFind, {New DataGridViewCellEventArgs(0, row)})
+    End Sub
+
+    'Clicks Save, closes each message box that it opens and returns their captions.
+    Private Function Save() As List(Of String)
+        Dim captions As New List(Of String)
+        Using t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot form).ToList()
+                                       captions.Add(box.Text)
+                                       box.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            form.cmdSav.PerformClick()
+        End Using
+        Return captions
+    End Function
+
+    <Fact>
+    Public Sub Open_ShowsTitleAccessListAndBlankReadOnlyPanel()
+        AddUnit(2, "Beta")
+        AddUnit(1, "Alpha")
+        Open()
+        Assert.Equal("Sales Units @ Test Co (tester) Ver. 1.0.0.0", form.Text)
+        Assert.True(form.cmdNew.Enabled)
+        Assert.False(form.cmdEdt.Enabled)
+        Assert.Equal({1, 2}, GridCodes())
+        Assert.Equal("Alpha", form.GridFind.Rows(0).Cells("UnitName").Value)
+        Assert.Equal("", form.sunitdesc.Text)
+        Assert.True(form.sunitdesc.ReadOnly AndAlso form.sunitprefix.ReadOnly AndAlso form.address.ReadOnly)
+    End Sub
+
+    <Fact>
+    Public Sub Find_NarrowsListToNamesContainingText()
+        AddUnit(1, "North Depot")
+        AddUnit(2, "South Depot")
+        AddUnit(3, "North Shop")
+        Open()
+        form.FindStr.Text = "North"
+        Assert.Equal({1, 3}, GridCodes())
+        form.FindStr.Text = ""
+        form.Find_Now.PerformClick()
+        Assert.Equal({1, 2, 3}, GridCodes())
+    End Sub
+
+    <Fact>
+    Public Sub DoubleClick_ShowsUnitAndItsMarks()
+        AddUnit(1, "Plain")
+        AddUnit(2, "Marked", iscancel:=1, islocked:=1)
+        Open()
+        DoubleClickRow(0)
+        Assert.Equal({"1", "Plain", "PX", "Addr", "Tel", "a@b.example", "NTN", "GST", "SRB"},
+                     {form.sunitcode.Text, form.sunitdesc.Text, form.sunitprefix.Text, form.address.Text, form.telno.Text,
+                      form.emailid.Text, form.ntnno.Text, form.gstno.Text, form.srbno.Text})
+        Assert.False(form.isCancel.Visible Or form.islocked.Visible)
+        DoubleClickRow(1)
+        Assert.Equal("Marked", form.sunitdesc.Text)
+        Assert.True(form.isCancel.Visible And form.islocked.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub PreviousAndNext_StepByCodeAndStayAtEnds()
+        AddUnit(5, "Five")
+        AddUnit(9, "Nine")
+        AddUnit(7, "Seven")
+        Open()
+        Dim seen As New List(Of String)
+        For Each button In {form.cmdNext, form.cmdNext, form.cmdNext, form.cmdNext, form.cmdPrev, form.cmdPrev, form.cmdPrev}
+            button.PerformClick()
+            seen.Add(form.sunitcode.Text & " " & form.sunitdesc.Text)
+        Next
+        Assert.Equal({"5 Five", "7 Seven", "9 Nine", "9 Nine", "7 Seven", "5 Five", "5 Five"}, seen)
+    End Sub
+
+    <Fact>
+    Public Sub NewThenSave_InsertsCodeOneWithFieldsAndEntryUser()
+        Open()
+        form.cmdNew.PerformClick()
+        Assert.Equal("**NEW**", form.sunitcode.Text)
+        Assert.False(form.sunitdesc.ReadOnly Or form.sunitprefix.ReadOnly Or form.srbno.ReadOnly)
+        form.sunitdesc.Text = "Head Office"
+        form.sunitprefix.Text = "HO"
+        form.gstno.Text = "G-1"
+        Assert.Empty(Save())
+        Dim row = Units().Rows.Cast(Of DataRow).Single()
+        Assert.Equal({"1", "Head Office", "HO", "G-1", "tester"},
+                     {CStr(row("sunitcode")), row("sunitdesc"), row("sunitprefix"), row("gstno"), row("entruser")})
+        Assert.NotEmpty(CStr(row("entrdate")))
+        Assert.Equal({1}, GridCodes())
+        Assert.True(form.sunitdesc.ReadOnly)
+    End Sub
+
+    <Fact>
+    Public Sub Save_GivesHighestCodePlusOne()
+        AddUnit(3, "Three")
+        AddUnit(7, "Seven")
+        Open()
+        form.cmdNew.PerformClick()
+        form.sunitdesc.Text = "Eight"
+        form.sunitprefix.Text = "EI"
+        Save()
+        Assert.Equal("Eight", Sql("select sunitdesc from GLSalesUnits where sunitcode=@p0", 8).Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub Save_WithoutNameOrPrefix_WarnsAndWritesNothing()
+        Open()
+        form.cmdNew.PerformClick()
+        form.sunitprefix.Text = "NP"
+        Assert.Equal({"WARNING"}, Save())
+        form.sunitdesc.Text = "No Prefix"
+        form.sunitprefix.Text = " "
+        Assert.Equal({"WARNING"}, Save())
+        Assert.Equal(0, Units().Rows.Count)
+        Assert.True(form.cmdSav.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub EditThenSave_UpdatesShownUnitWithUpdateUser()
+        AddUnit(1, "Old Name")
+        Open()
+        DoubleClickRow(0)
+        Assert.True(form.cmdEdt.Enabled)
+        form.cmdEdt.PerformClick()
+        Assert.False(form.sunitdesc.ReadOnly)
+        form.sunitdesc.Text = "New Name"
+        form.FindStr.Text = "Name"
+        Assert.Empty(Save())
+        Dim row = Units().Rows.Cast(Of DataRow).Single()
+        Assert.Equal({"1", "New Name", "tester"}, {CStr(row("sunitcode")), row("sunitdesc"), row("updtuser")})
+        Assert.NotEmpty(CStr(row("updtdate")))
+    End Sub
+
+    <Fact>
+    Public Sub Edit_StaysDisabledForCancelledLockedOrWithoutEditFlag()
+        AddUnit(1, "Open")
+        AddUnit(2, "Cancelled", iscancel:=1)
+        AddUnit(3, "Locked", islocked:=1)
+        sAccess = "1011"
+        Open()
+        Assert.True(form.cmdNew.Enabled)
+        DoubleClickRow(0)
+        Assert.False(form.cmdEdt.Enabled)
+        form.Dispose()
+        sAccess = "0111"
+        Open()
+        Assert.False(form.cmdNew.Enabled)
+        Dim edit As New List(Of Boolean)
+        For row = 0 To 2
+            DoubleClickRow(row)
+            edit.Add(form.cmdEdt.Enabled)
+        Next
+        Assert.Equal({True, False, False}, edit)
+    End Sub
+
+    <Fact>
+    Public Sub Undo_DiscardsEntryAndReturnsToBlankReadOnlyForm()
+        AddUnit(1, "Kept")
+        Open()
+        form.cmdNew.PerformClick()
+        form.sunitdesc.Text = "Discarded"
+        form.sunitprefix.Text = "DI"
+        AddUnit(2, "Added Meanwhile")
+        form.cmdRev.PerformClick()
+        Assert.Equal({"Kept", "Added Meanwhile"}, Units().Rows.Cast(Of DataRow).Select(Function(r) CStr(r("sunitdesc"))))
+        Assert.Equal({1, 2}, GridCodes())
+        Assert.Equal({"0", ""}, {form.sunitcode.Text, form.sunitdesc.Text})
+        Assert.True(form.sunitdesc.ReadOnly And Not form.cmdSav.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub CloseButtonAndExitMenu_CloseTheForm()
+        Open()
+        form.cmdExt.PerformClick()
+        Assert.True(form.IsDisposed)
+        Open()
+        form.ExitToolStripMenuItem.PerformClick()
+        Assert.True(form.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub Enter_MovesToNextField()
+        'Keys reach the form through a running message loop, sent to the window that the window manager made active.
+        form = New GLSalesUnits()
+        Dim focused As String = "", sent As Boolean = False, ticks As Integer = 0
+        Using steps As New Timer With {.Interval = 100}
+            AddHandler steps.Tick, Sub()
+                                       ticks += 1
+                                       If sent Then
+                                           focused = form.ActiveControl.Name
+                                           form.Close()
+                                       ElseIf Form.ActiveForm Is form Then
+                                           form.cmdNew.PerformClick()
+                                           SendKeys.Send("{ENTER}")
+                                           sent = True
+                                       ElseIf ticks > 50 Then
+                                           form.Close()
+                                       End If
+                                   End Sub
+            steps.Start()
+            form.ShowDialog()
+        End Using
+        Assert.Equal("address", focused)
+    End Sub
+
+    <Fact>
+    Public Sub ExecSql_ReturnsEmptyOnSuccessAndServerMessageOnError()
+        Assert.Equal("", DBFunctions.exec_sql(DBFunctions.dsnCompType, DBFunctions.dsnCompStr, "update GLSalesUnits set islocked=islocked"))
+        Assert.Contains("NoSuchTable", DBFunctions.exec_sql(DBFunctions.dsnCompType, DBFunctions.dsnCompStr, "update NoSuchTable set x=x"))
+    End Sub
+
+    <Fact>
+    Public Sub CheckTranexist_AnswersWhetherARowMeetsTheCondition()
+        AddUnit(4, "Four")
+        Assert.True(check_tranexist(dsnCompType, dsnCompStr, "GLSalesUnits", "sunitcode=4 "))
+        Assert.False(check_tranexist(dsnCompType, dsnCompStr, "GLSalesUnits", "sunitcode=5 "))
+    End Sub
+End Class
