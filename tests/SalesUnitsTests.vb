@@ -13,7 +13,7 @@ Public Class SalesUnitsTests
     Implements IDisposable
 
     Const Db As String = "server=localhost;port=3306;database=salesunits;user id=salesunits;password=salesunits;SslMode=Disabled"
-    Private form As GLSalesUnits
+    Private unitsForm As GLSalesUnits
 
     Public Sub New()
         DBFunctions.dsnCompType = "MySQL"
@@ -28,7 +28,7 @@ Public Class SalesUnitsTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If form IsNot Nothing Then form.Dispose()
+        If unitsForm IsNot Nothing Then unitsForm.Dispose()
         Sql("delete from GLSalesUnits")
     End Sub
 
@@ -57,18 +57,18 @@ Public Class SalesUnitsTests
     End Function
 
     Private Sub Open()
-        form = New GLSalesUnits()
-        form.Show()
+        unitsForm = New GLSalesUnits()
+        unitsForm.Show()
         Application.DoEvents()
     End Sub
 
     Private Function GridCodes() As Integer()
-        Return form.GridFind.Rows.Cast(Of DataGridViewRow).Select(Function(r) CInt(r.Cells("UnitId").Value)).ToArray()
+        Return unitsForm.GridFind.Rows.Cast(Of DataGridViewRow).Select(Function(r) CInt(r.Cells("UnitId").Value)).ToArray()
     End Function
 
     Private Sub DoubleClickRow(row As Integer)
         GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).
-            Invoke(form.GridFind, {New DataGridViewCellEventArgs(0, row)})
+            Invoke(unitsForm.GridFind, {New DataGridViewCellEventArgs(0, row)})
     End Sub
 
     'Clicks Save, closes each message box that it opens and returns their captions.
@@ -76,13 +76,13 @@ Public Class SalesUnitsTests
         Dim captions As New List(Of String)
         Using t As New Timer With {.Interval = 100}
             AddHandler t.Tick, Sub()
-                                   For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot form).ToList()
+                                   For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot unitsForm).ToList()
                                        captions.Add(box.Text)
                                        box.Close()
                                    Next
                                End Sub
             t.Start()
-            form.cmdSav.PerformClick()
+            unitsForm.cmdSav.PerformClick()
         End Using
         Return captions
     End Function
@@ -92,13 +92,13 @@ Public Class SalesUnitsTests
         AddUnit(2, "Beta")
         AddUnit(1, "Alpha")
         Open()
-        Assert.Equal("Sales Units @ Test Co (tester) Ver. 1.0.0.0", form.Text)
-        Assert.True(form.cmdNew.Enabled)
-        Assert.False(form.cmdEdt.Enabled)
+        Assert.Equal("Sales Units @ Test Co (tester) Ver. 1.0.0.0", unitsForm.Text)
+        Assert.True(unitsForm.cmdNew.Enabled)
+        Assert.False(unitsForm.cmdEdt.Enabled)
         Assert.Equal({1, 2}, GridCodes())
-        Assert.Equal("Alpha", form.GridFind.Rows(0).Cells("UnitName").Value)
-        Assert.Equal("", form.sunitdesc.Text)
-        Assert.True(form.sunitdesc.ReadOnly AndAlso form.sunitprefix.ReadOnly AndAlso form.address.ReadOnly)
+        Assert.Equal("Alpha", unitsForm.GridFind.Rows(0).Cells("UnitName").Value)
+        Assert.Equal("", unitsForm.sunitdesc.Text)
+        Assert.True(unitsForm.sunitdesc.ReadOnly AndAlso unitsForm.sunitprefix.ReadOnly AndAlso unitsForm.address.ReadOnly)
     End Sub
 
     <Fact>
@@ -107,10 +107,10 @@ Public Class SalesUnitsTests
         AddUnit(2, "South Depot")
         AddUnit(3, "North Shop")
         Open()
-        form.FindStr.Text = "North"
+        unitsForm.FindStr.Text = "North"
         Assert.Equal({1, 3}, GridCodes())
-        form.FindStr.Text = ""
-        form.Find_Now.PerformClick()
+        unitsForm.FindStr.Text = ""
+        unitsForm.Find_Now.PerformClick()
         Assert.Equal({1, 2, 3}, GridCodes())
     End Sub
 
@@ -121,12 +121,12 @@ Public Class SalesUnitsTests
         Open()
         DoubleClickRow(0)
         Assert.Equal({"1", "Plain", "PX", "Addr", "Tel", "a@b.example", "NTN", "GST", "SRB"},
-                     {form.sunitcode.Text, form.sunitdesc.Text, form.sunitprefix.Text, form.address.Text, form.telno.Text,
-                      form.emailid.Text, form.ntnno.Text, form.gstno.Text, form.srbno.Text})
-        Assert.False(form.isCancel.Visible Or form.islocked.Visible)
+                     {unitsForm.sunitcode.Text, unitsForm.sunitdesc.Text, unitsForm.sunitprefix.Text, unitsForm.address.Text, unitsForm.telno.Text,
+                      unitsForm.emailid.Text, unitsForm.ntnno.Text, unitsForm.gstno.Text, unitsForm.srbno.Text})
+        Assert.False(unitsForm.isCancel.Visible Or unitsForm.islocked.Visible)
         DoubleClickRow(1)
-        Assert.Equal("Marked", form.sunitdesc.Text)
-        Assert.True(form.isCancel.Visible And form.islocked.Visible)
+        Assert.Equal("Marked", unitsForm.sunitdesc.Text)
+        Assert.True(unitsForm.isCancel.Visible And unitsForm.islocked.Visible)
     End Sub
 
     <Fact>
@@ -136,9 +136,9 @@ Public Class SalesUnitsTests
         AddUnit(7, "Seven")
         Open()
         Dim seen As New List(Of String)
-        For Each button In {form.cmdNext, form.cmdNext, form.cmdNext, form.cmdNext, form.cmdPrev, form.cmdPrev, form.cmdPrev}
+        For Each button In {unitsForm.cmdNext, unitsForm.cmdNext, unitsForm.cmdNext, unitsForm.cmdNext, unitsForm.cmdPrev, unitsForm.cmdPrev, unitsForm.cmdPrev}
             button.PerformClick()
-            seen.Add(form.sunitcode.Text & " " & form.sunitdesc.Text)
+            seen.Add(unitsForm.sunitcode.Text & " " & unitsForm.sunitdesc.Text)
         Next
         Assert.Equal({"5 Five", "7 Seven", "9 Nine", "9 Nine", "7 Seven", "5 Five", "5 Five"}, seen)
     End Sub
@@ -146,19 +146,19 @@ Public Class SalesUnitsTests
     <Fact>
     Public Sub NewThenSave_InsertsCodeOneWithFieldsAndEntryUser()
         Open()
-        form.cmdNew.PerformClick()
-        Assert.Equal("**NEW**", form.sunitcode.Text)
-        Assert.False(form.sunitdesc.ReadOnly Or form.sunitprefix.ReadOnly Or form.srbno.ReadOnly)
-        form.sunitdesc.Text = "Head Office"
-        form.sunitprefix.Text = "HO"
-        form.gstno.Text = "G-1"
+        unitsForm.cmdNew.PerformClick()
+        Assert.Equal("**NEW**", unitsForm.sunitcode.Text)
+        Assert.False(unitsForm.sunitdesc.ReadOnly Or unitsForm.sunitprefix.ReadOnly Or unitsForm.srbno.ReadOnly)
+        unitsForm.sunitdesc.Text = "Head Office"
+        unitsForm.sunitprefix.Text = "HO"
+        unitsForm.gstno.Text = "G-1"
         Assert.Empty(Save())
         Dim row = Units().Rows.Cast(Of DataRow).Single()
         Assert.Equal({"1", "Head Office", "HO", "G-1", "tester"},
                      {CStr(row("sunitcode")), row("sunitdesc"), row("sunitprefix"), row("gstno"), row("entruser")})
         Assert.NotEmpty(CStr(row("entrdate")))
         Assert.Equal({1}, GridCodes())
-        Assert.True(form.sunitdesc.ReadOnly)
+        Assert.True(unitsForm.sunitdesc.ReadOnly)
     End Sub
 
     <Fact>
@@ -166,9 +166,9 @@ Public Class SalesUnitsTests
         AddUnit(3, "Three")
         AddUnit(7, "Seven")
         Open()
-        form.cmdNew.PerformClick()
-        form.sunitdesc.Text = "Eight"
-        form.sunitprefix.Text = "EI"
+        unitsForm.cmdNew.PerformClick()
+        unitsForm.sunitdesc.Text = "Eight"
+        unitsForm.sunitprefix.Text = "EI"
         Save()
         Assert.Equal("Eight", Sql("select sunitdesc from GLSalesUnits where sunitcode=@p0", 8).Rows(0)(0))
     End Sub
@@ -176,14 +176,14 @@ Public Class SalesUnitsTests
     <Fact>
     Public Sub Save_WithoutNameOrPrefix_WarnsAndWritesNothing()
         Open()
-        form.cmdNew.PerformClick()
-        form.sunitprefix.Text = "NP"
+        unitsForm.cmdNew.PerformClick()
+        unitsForm.sunitprefix.Text = "NP"
         Assert.Equal({"WARNING"}, Save())
-        form.sunitdesc.Text = "No Prefix"
-        form.sunitprefix.Text = " "
+        unitsForm.sunitdesc.Text = "No Prefix"
+        unitsForm.sunitprefix.Text = " "
         Assert.Equal({"WARNING"}, Save())
         Assert.Equal(0, Units().Rows.Count)
-        Assert.True(form.cmdSav.Enabled)
+        Assert.True(unitsForm.cmdSav.Enabled)
     End Sub
 
     <Fact>
@@ -191,11 +191,11 @@ Public Class SalesUnitsTests
         AddUnit(1, "Old Name")
         Open()
         DoubleClickRow(0)
-        Assert.True(form.cmdEdt.Enabled)
-        form.cmdEdt.PerformClick()
-        Assert.False(form.sunitdesc.ReadOnly)
-        form.sunitdesc.Text = "New Name"
-        form.FindStr.Text = "Name"
+        Assert.True(unitsForm.cmdEdt.Enabled)
+        unitsForm.cmdEdt.PerformClick()
+        Assert.False(unitsForm.sunitdesc.ReadOnly)
+        unitsForm.sunitdesc.Text = "New Name"
+        unitsForm.FindStr.Text = "Name"
         Assert.Empty(Save())
         Dim row = Units().Rows.Cast(Of DataRow).Single()
         Assert.Equal({"1", "New Name", "tester"}, {CStr(row("sunitcode")), row("sunitdesc"), row("updtuser")})
@@ -209,17 +209,17 @@ Public Class SalesUnitsTests
         AddUnit(3, "Locked", islocked:=1)
         sAccess = "1011"
         Open()
-        Assert.True(form.cmdNew.Enabled)
+        Assert.True(unitsForm.cmdNew.Enabled)
         DoubleClickRow(0)
-        Assert.False(form.cmdEdt.Enabled)
-        form.Dispose()
+        Assert.False(unitsForm.cmdEdt.Enabled)
+        unitsForm.Dispose()
         sAccess = "0111"
         Open()
-        Assert.False(form.cmdNew.Enabled)
+        Assert.False(unitsForm.cmdNew.Enabled)
         Dim edit As New List(Of Boolean)
         For row = 0 To 2
             DoubleClickRow(row)
-            edit.Add(form.cmdEdt.Enabled)
+            edit.Add(unitsForm.cmdEdt.Enabled)
         Next
         Assert.Equal({True, False, False}, edit)
     End Sub
@@ -228,48 +228,48 @@ Public Class SalesUnitsTests
     Public Sub Undo_DiscardsEntryAndReturnsToBlankReadOnlyForm()
         AddUnit(1, "Kept")
         Open()
-        form.cmdNew.PerformClick()
-        form.sunitdesc.Text = "Discarded"
-        form.sunitprefix.Text = "DI"
+        unitsForm.cmdNew.PerformClick()
+        unitsForm.sunitdesc.Text = "Discarded"
+        unitsForm.sunitprefix.Text = "DI"
         AddUnit(2, "Added Meanwhile")
-        form.cmdRev.PerformClick()
+        unitsForm.cmdRev.PerformClick()
         Assert.Equal({"Kept", "Added Meanwhile"}, Units().Rows.Cast(Of DataRow).Select(Function(r) CStr(r("sunitdesc"))))
         Assert.Equal({1, 2}, GridCodes())
-        Assert.Equal({"0", ""}, {form.sunitcode.Text, form.sunitdesc.Text})
-        Assert.True(form.sunitdesc.ReadOnly And Not form.cmdSav.Enabled)
+        Assert.Equal({"0", ""}, {unitsForm.sunitcode.Text, unitsForm.sunitdesc.Text})
+        Assert.True(unitsForm.sunitdesc.ReadOnly And Not unitsForm.cmdSav.Enabled)
     End Sub
 
     <Fact>
     Public Sub CloseButtonAndExitMenu_CloseTheForm()
         Open()
-        form.cmdExt.PerformClick()
-        Assert.True(form.IsDisposed)
+        unitsForm.cmdExt.PerformClick()
+        Assert.True(unitsForm.IsDisposed)
         Open()
-        form.ExitToolStripMenuItem.PerformClick()
-        Assert.True(form.IsDisposed)
+        unitsForm.ExitToolStripMenuItem.PerformClick()
+        Assert.True(unitsForm.IsDisposed)
     End Sub
 
     <Fact>
     Public Sub Enter_MovesToNextField()
-        'Keys reach the form through a running message loop, sent to the window that the window manager made active.
-        form = New GLSalesUnits()
+        'Keys reach the unitsForm through a running message loop, sent to the window that the window manager made active.
+        unitsForm = New GLSalesUnits()
         Dim focused As String = "", sent As Boolean = False, ticks As Integer = 0
         Using steps As New Timer With {.Interval = 100}
             AddHandler steps.Tick, Sub()
                                        ticks += 1
                                        If sent Then
-                                           focused = form.ActiveControl.Name
-                                           form.Close()
-                                       ElseIf Form.ActiveForm Is form Then
-                                           form.cmdNew.PerformClick()
+                                           focused = unitsForm.ActiveControl.Name
+                                           unitsForm.Close()
+                                       ElseIf Form.ActiveForm Is unitsForm Then
+                                           unitsForm.cmdNew.PerformClick()
                                            SendKeys.Send("{ENTER}")
                                            sent = True
                                        ElseIf ticks > 50 Then
-                                           form.Close()
+                                           unitsForm.Close()
                                        End If
                                    End Sub
             steps.Start()
-            form.ShowDialog()
+            unitsForm.ShowDialog()
         End Using
         Assert.Equal("address", focused)
     End Sub
