@@ -251,7 +251,7 @@ Public Class SalesUnitsTests
 
     <Fact>
     Public Sub Enter_MovesToNextField()
-        'Keys reach the unitsForm through a running message loop, sent to the window that the window manager made active.
+        'Keys reach the form through a running message loop, sent to the window that the window manager made active.
         unitsForm = New GLSalesUnits()
         Dim focused As String = "", sent As Boolean = False, ticks As Integer = 0
         Using steps As New Timer With {.Interval = 100}
