@@ -17,12 +17,14 @@ Public Module DBFunctions
         Return dt
     End Function
 
-    'Runs an insert, update or delete; returns "" when it went through, else the error message.
-    Public Function exec_sql(ByVal DsnType As String, ByVal DsnStr As String, ByVal mQuery As String) As String
+    'Runs an insert, update or delete with the values of its parameters;
+    'returns "" when it went through, else the error message.
+    Public Function exec_sql(ByVal DsnType As String, ByVal DsnStr As String, ByVal mQuery As String, ParamArray mParams() As MySqlParameter) As String
         Try
             Using conn As New MySqlConnection(DsnStr)
                 conn.Open()
                 Using cmd As New MySqlCommand(mQuery, conn)
+                    cmd.Parameters.AddRange(mParams)
                     cmd.ExecuteNonQuery()
                 End Using
             End Using

@@ -1,5 +1,5 @@
 -- Table GLSalesUnits of the company database, as the form GLSalesUnits reads and writes it.
--- The form writes entrdate / updtdate as text 'yyyyMMdd hh:mm', which no DATETIME column takes.
+-- The form writes entrdate / updtdate as text 'yyyyMMdd HH:mm', which no DATETIME column takes.
 CREATE TABLE IF NOT EXISTS GLSalesUnits (
     sunitcode   INT NOT NULL PRIMARY KEY,
     sunitdesc   VARCHAR(50),

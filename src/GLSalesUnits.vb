@@ -189,6 +189,7 @@ Public Class GLSalesUnits
 
     Private Sub cmdsav_Click(sender As Object, e As EventArgs) Handles cmdSav.Click
         misErrors = VariantType.Empty
+        mErrMessage = ""
         If misErrors <= 0 And Len(Trim(sunitdesc.Text)) <= 0 Then
             Dim iResp01 As VariantType
             iResp01 = MsgBox("Descripton not properly entered!", MsgBoxStyle.OkOnly, "WARNING")
@@ -236,7 +237,7 @@ Public Class GLSalesUnits
             mQuery = "Insert Into GLSalesUnits(sunitcode,"
             mQuery = mQuery + "iscancel,cancuser,cancdate,entruser,entrdate) "
             mQuery = mQuery + "Values(" + CStr(Val(sunitcode.Text)) + ","
-            mQuery = mQuery + "0,'',null,'" + sUserId + "','" + Format(Now, "yyyyMMdd hh:mm") + "'"
+            mQuery = mQuery + "0,'',null,'" + sUserId + "','" + Format(Now, "yyyyMMdd HH:mm") + "'"
             mQuery = mQuery + ")"
             mErrMessage = DBFunctions.exec_sql(DBFunctions.dsnCompType, DBFunctions.dsnCompStr, mQuery)
             If Len(Trim(mErrMessage)) <= 0 Then
@@ -249,18 +250,26 @@ Public Class GLSalesUnits
 
         If Len(Trim(mErrMessage)) <= 0 Then
             mQuery = "Update GLSalesUnits Set "
-            mQuery = mQuery + "sunitdesc='" + Trim(Replace(sunitdesc.Text, "'", "")) + "',"
-            mQuery = mQuery + "sunitprefix='" + Trim(Replace(sunitprefix.Text, "'", "")) + "',"
-            mQuery = mQuery + "address='" + Trim(Replace(address.Text, "'", "")) + "',"
-            mQuery = mQuery + "telno='" + Trim(Replace(telno.Text, "'", "")) + "',"
-            mQuery = mQuery + "emailid='" + Trim(Replace(emailid.Text, "'", "")) + "',"
-            mQuery = mQuery + "ntnno='" + Trim(Replace(ntnno.Text, "'", "")) + "',"
-            mQuery = mQuery + "gstno='" + Trim(Replace(gstno.Text, "'", "")) + "',"
-            mQuery = mQuery + "srbno='" + Trim(Replace(srbno.Text, "'", "")) + "',"
+            mQuery = mQuery + "sunitdesc=@sunitdesc,"
+            mQuery = mQuery + "sunitprefix=@sunitprefix,"
+            mQuery = mQuery + "address=@address,"
+            mQuery = mQuery + "telno=@telno,"
+            mQuery = mQuery + "emailid=@emailid,"
+            mQuery = mQuery + "ntnno=@ntnno,"
+            mQuery = mQuery + "gstno=@gstno,"
+            mQuery = mQuery + "srbno=@srbno,"
             mQuery = mQuery + "iscancel=0,cancuser='',cancdate=null,"
-            mQuery = mQuery + "updtuser='" + sUserId + "',updtdate='" + Format(Now, "yyyyMMdd hh:mm") + "' "
+            mQuery = mQuery + "updtuser='" + sUserId + "',updtdate='" + Format(Now, "yyyyMMdd HH:mm") + "' "
             mQuery = mQuery + "Where sunitcode=" + CStr(Val(sunitcode.Text)) + " "
-            mErrMessage = DBFunctions.exec_sql(DBFunctions.dsnCompType, DBFunctions.dsnCompStr, mQuery)
+            mErrMessage = DBFunctions.exec_sql(DBFunctions.dsnCompType, DBFunctions.dsnCompStr, mQuery,
+                New MySqlParameter("@sunitdesc", Trim(Replace(sunitdesc.Text, "'", ""))),
+                New MySqlParameter("@sunitprefix", Trim(Replace(sunitprefix.Text, "'", ""))),
+                New MySqlParameter("@address", Trim(Replace(address.Text, "'", ""))),
+                New MySqlParameter("@telno", Trim(Replace(telno.Text, "'", ""))),
+                New MySqlParameter("@emailid", Trim(Replace(emailid.Text, "'", ""))),
+                New MySqlParameter("@ntnno", Trim(Replace(ntnno.Text, "'", ""))),
+                New MySqlParameter("@gstno", Trim(Replace(gstno.Text, "'", ""))),
+                New MySqlParameter("@srbno", Trim(Replace(srbno.Text, "'", ""))))
             If Len(Trim(mErrMessage)) > 0 Then
                 MsgBox(mErrMessage)
                 Exit Sub

@@ -158,6 +158,7 @@ Public Class SalesUnitsTests
                      {CStr(row("sunitcode")), row("sunitdesc"), row("sunitprefix"), row("gstno"), row("entruser")})
         Assert.NotEmpty(CStr(row("entrdate")))
         Assert.Equal({1}, GridCodes())
+        Assert.Equal("Head Office", unitsForm.sunitdesc.Text)
         Assert.True(unitsForm.sunitdesc.ReadOnly)
     End Sub
 
@@ -195,11 +196,31 @@ Public Class SalesUnitsTests
         unitsForm.cmdEdt.PerformClick()
         Assert.False(unitsForm.sunitdesc.ReadOnly)
         unitsForm.sunitdesc.Text = "New Name"
+        unitsForm.address.Text = "Block C\"
         unitsForm.FindStr.Text = "Name"
         Assert.Empty(Save())
         Dim row = Units().Rows.Cast(Of DataRow).Single()
-        Assert.Equal({"1", "New Name", "tester"}, {CStr(row("sunitcode")), row("sunitdesc"), row("updtuser")})
+        Assert.Equal({"1", "New Name", "Block C\", "PX", "tester"},
+                     {CStr(row("sunitcode")), row("sunitdesc"), row("address"), row("sunitprefix"), row("updtuser")})
         Assert.NotEmpty(CStr(row("updtdate")))
+    End Sub
+
+    <Fact>
+    Public Sub Save_AfterTheServerRefusedOne_UpdatesOnTheNextSave()
+        AddUnit(1, "Old Name")
+        Open()
+        DoubleClickRow(0)
+        unitsForm.cmdEdt.PerformClick()
+        unitsForm.sunitdesc.Text = "New Name"
+        Sql("create trigger RefuseUpdate before update on GLSalesUnits for each row signal sqlstate '45000' set message_text='Refused'")
+        Try
+            Assert.Single(Save())
+            Assert.True(unitsForm.cmdSav.Enabled)
+        Finally
+            Sql("drop trigger RefuseUpdate")
+        End Try
+        Assert.Empty(Save())
+        Assert.Equal("New Name", Units().Rows(0)("sunitdesc"))
     End Sub
 
     <Fact>
