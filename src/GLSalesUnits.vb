@@ -36,7 +36,7 @@ Public Class GLSalesUnits
         Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
-    Private Sub GLChrtCtrl_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub GLSalesUnits_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim mVersion As String = ""
         Dim dynVer As String
         dynVer = Me.GetType().Assembly.GetName().Name
