@@ -15,11 +15,11 @@ Public Class GLSalesUnits
     Dim AlowAdd, AlowEdt, AlowDel, AlowPrnt As Boolean
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-        Dim keycode As Integer = CInt(msg.WParam.ToInt32())
+        Dim keycode As Integer = msg.WParam.ToInt32()
         Select Case keycode
             Case Keys.Enter
 
-                Select Case ActiveControl.GetType.Name.Trim.ToString.ToUpper
+                Select Case ActiveControl.GetType.Name.Trim.ToUpper
                     Case "TextBox".ToUpper
                         SendKeys.Send("{tab}")
                         Return True
@@ -42,8 +42,7 @@ Public Class GLSalesUnits
         dynVer = Me.GetType().Assembly.GetName().Name
         dynVer = dynVer + ".dll"
         If System.IO.File.Exists(sComponentPath + "\" + dynVer) = True Then
-            Dim fine As Object = FileVersionInfo.GetVersionInfo(sComponentPath + "\" + dynVer)
-            mVersion = fine.FileVersion.ToString()
+            mVersion = FileVersionInfo.GetVersionInfo(sComponentPath + "\" + dynVer).FileVersion.ToString()
         End If
         Me.Text = sMenudesc + " @ " + sCompName + " (" + sUserId + ") Ver. " + mVersion
         Me.Tag = sFormpara
@@ -191,14 +190,12 @@ Public Class GLSalesUnits
         misErrors = VariantType.Empty
         mErrMessage = ""
         If misErrors <= 0 And Len(Trim(sunitdesc.Text)) <= 0 Then
-            Dim iResp01 As VariantType
-            iResp01 = MsgBox("Descripton not properly entered!", MsgBoxStyle.OkOnly, "WARNING")
+            MsgBox("Descripton not properly entered!", MsgBoxStyle.OkOnly, "WARNING")
             misErrors = misErrors + 1
         End If
 
         If misErrors <= 0 And Len(Trim(sunitprefix.Text)) <= 0 Then
-            Dim iResp02 As VariantType
-            iResp02 = MsgBox("Unit Prefix not properly entered!", MsgBoxStyle.OkOnly, "WARNING")
+            MsgBox("Unit Prefix not properly entered!", MsgBoxStyle.OkOnly, "WARNING")
             misErrors = misErrors + 1
         End If
 
@@ -221,8 +218,7 @@ Public Class GLSalesUnits
         End If
 
         If misErrors <= 0 And Val(sunitcode.Text) <= 0 Then
-            Dim iResp03 As VariantType
-            iResp03 = MsgBox("Code not properly generated!", MsgBoxStyle.OkOnly, "WARNING")
+            MsgBox("Code not properly generated!", MsgBoxStyle.OkOnly, "WARNING")
             misErrors = misErrors + 1
         End If
 
